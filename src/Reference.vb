@@ -31,7 +31,7 @@ Public Class ingface
     
     Public Sub New()
         MyBase.New
-        Me.Url = "http://50.97.221.2:8089/listener/ingface"
+        Me.Url = Global.data.My.MySettings.Default.data_ingface
     End Sub
     
     Public Event helloCompleted As helloCompletedEventHandler

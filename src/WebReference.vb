@@ -616,6 +616,16 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://50.97.221.2:8089/listener/ingface")>  _
+        Public ReadOnly Property data_ingface() As String
+            Get
+                Return CType(Me("data_ingface"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
