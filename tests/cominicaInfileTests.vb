@@ -2,12 +2,12 @@
 Public Class ServicioFixture
     Public Sub New()
         Dim puerto = PuertoLibre()
-        Apuntar("http://127.0.0.1:" & puerto & "/listener/ingface")
+        Apuntar(puerto)
         Call New Threading.Thread(AddressOf New Servicio(puerto, "usuario", "clave").Atender) With {.IsBackground = True}.Start()
     End Sub
 
-    Public Shared Sub Apuntar(ByVal url As String)
-        Global.data.My.MySettings.Default("data_ingface") = url
+    Public Shared Sub Apuntar(ByVal puerto As Integer)
+        Global.data.My.MySettings.Default("data_ingface") = "http://127.0.0.1:" & puerto & "/listener/ingface"
     End Sub
 
     Public Shared Function PuertoLibre() As Integer
@@ -48,12 +48,12 @@ Public Class cominicaInfileTests
 
     <Fact>
     Public Sub enviaData_sin_servicio_devuelve_el_mensaje_de_red()
-        Dim com As cominicaInfile, url = New ingface().Url
-        ServicioFixture.Apuntar("http://127.0.0.1:" & ServicioFixture.PuertoLibre() & "/listener/ingface")
+        Dim com As cominicaInfile, puerto = New Uri(New ingface().Url).Port
+        ServicioFixture.Apuntar(ServicioFixture.PuertoLibre())
         Try
             com = Factura("900")
         Finally
-            ServicioFixture.Apuntar(url)
+            ServicioFixture.Apuntar(puerto)
         End Try
         Assert.StartsWith("0,     Error de comunicación", com.enviaData("usuario", "clave"))
     End Sub

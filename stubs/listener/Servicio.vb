@@ -135,8 +135,9 @@ Public Class Servicio
 
     ''' <summary>Reads the unqualified child element of an operation as the type that ingface sends.</summary>
     Private Shared Function Leer(Of T)(ByVal op As XmlElement, ByVal nombre As String) As T
-        If op(nombre, "") Is Nothing Then Return Nothing
-        Return CType(Serializador(GetType(T), nombre).Deserialize(New XmlNodeReader(op(nombre, ""))), T)
+        Dim elemento = op(nombre, "")
+        If elemento Is Nothing Then Return Nothing
+        Return CType(Serializador(GetType(T), nombre).Deserialize(New XmlNodeReader(elemento)), T)
     End Function
 
     Private Shared Function Serializador(ByVal tipo As Type, ByVal elemento As String) As XmlSerializer
