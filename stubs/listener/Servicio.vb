@@ -10,6 +10,7 @@ Public Class Servicio
     Private ReadOnly documentos As New Dictionary(Of String, dte)
     Private ReadOnly anexos As New Dictionary(Of String, String)
     Private ReadOnly http As New HttpListener
+    Private Shared ReadOnly serializadores As New Concurrent.ConcurrentDictionary(Of String, XmlSerializer)
 
     Public Shared Sub Main(ByVal args() As String)
         Dim servicio As New Servicio(CInt(args(0)), args(1), args(2))
@@ -140,8 +141,9 @@ Public Class Servicio
         Return CType(Serializador(GetType(T), nombre).Deserialize(New XmlNodeReader(elemento)), T)
     End Function
 
+    ''' <summary>One serializer for each type and element name, built once: every one built with a root stays in memory.</summary>
     Private Shared Function Serializador(ByVal tipo As Type, ByVal elemento As String) As XmlSerializer
-        Return New XmlSerializer(tipo, New XmlRootAttribute(elemento) With {.Namespace = ""})
+        Return serializadores.GetOrAdd(tipo.FullName & "/" & elemento, Function(llave) New XmlSerializer(tipo, New XmlRootAttribute(elemento) With {.Namespace = ""}))
     End Function
 
     Private Shared Function Texto(ByVal d As dte) As String
