@@ -11,8 +11,7 @@ Public Class cominicaInfile : implements inter1
     Dim dte As New dte
     Dim deta As New detalleDte
     Public Function comunicaWs(ByVal nombre As String) As String Implements inter1.comunicaWs
-        Dim respuesta As String = obj.hello(nombre)
-        Return respuesta
+        Return obj.hello(nombre)
     End Function
 
     Public Function setDte(ByVal cabecera As String, ByVal perso1 As String, ByVal perso2 As String, ByVal perso3 As String, ByVal perso4 As String, ByVal perso5 As String, ByVal perso6 As String,
@@ -54,10 +53,10 @@ Public Class cominicaInfile : implements inter1
         dte.importeNetoGravadoSpecified = True
         dte.detalleImpuestosIva = Convert.ToDouble(lista(16))
         dte.tipoCambio = Convert.ToDouble(lista(17))
-        dte.direccionComercialComprador = CStr(lista(18))
+        dte.direccionComercialComprador = lista(18)
         dte.serieDocumento = lista(19)
         dte.importeOtrosImpuestos = CDbl(lista(20))
-        dte.numeroResolucion = CStr(lista(21))
+        dte.numeroResolucion = lista(21)
         dte.municipioComprador = lista(22)
         dte.nombreComercialComprador = lista(23)
         dte.departamentoComprador = lista(24)
@@ -140,16 +139,15 @@ Public Class cominicaInfile : implements inter1
     End Function
 
     Public Function enviaData(ByVal usuario As String, ByVal clave As String) As String Implements inter1.enviaData
-        Dim retorna As String = ""
         ' CStr(False) yields "False", the tail of a rejection reply when no exception occurred.
-        retorna = CStr(False)
+        Dim retorna As String = CStr(False)
         Dim resu As New responseDte
         Dim peticion As New requestDte
 
 
         peticion.dte = dte
-        peticion.usuario = CStr(usuario)
-        peticion.clave = CStr(clave)
+        peticion.usuario = usuario
+        peticion.clave = clave
         Try
             resu = obj.registrarDte(peticion)
         Catch ex As Exception
