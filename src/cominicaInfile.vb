@@ -3,7 +3,7 @@ Option Explicit On
 Imports System.web.services
 <Microsoft.VisualBasic.ComClass()> <System.Serializable()> _
 Public Class cominicaInfile : implements inter1
-    Private obj As New ingface
+    Private servicio As New ingface
     ''' <summary>
     ''' One invoice is built across calls. Header fields and lines stay until overwritten, including
     ''' after enviaData.
@@ -11,7 +11,7 @@ Public Class cominicaInfile : implements inter1
     Dim dte As New dte
     Dim deta As New detalleDte
     Public Function comunicaWs(ByVal nombre As String) As String Implements inter1.comunicaWs
-        Return obj.hello(nombre)
+        Return servicio.hello(nombre)
     End Function
 
     Public Function setDte(ByVal cabecera As String, ByVal perso1 As String, ByVal perso2 As String, ByVal perso3 As String, ByVal perso4 As String, ByVal perso5 As String, ByVal perso6 As String,
@@ -149,7 +149,7 @@ Public Class cominicaInfile : implements inter1
         peticion.usuario = usuario
         peticion.clave = clave
         Try
-            resu = obj.registrarDte(peticion)
+            resu = servicio.registrarDte(peticion)
         Catch ex As Exception
             retorna = "Error de comunicación [red] [internet] ó [Servidor GFACE] no responde"
         End Try
